@@ -281,7 +281,7 @@ Public Class Form1
             Tempkey.SetValue("Server", "1")      '将服务器序号写入注册表
             ' Setting the text fires the TextChanged handlers that fill FtpRoot, FtpUser and
             ' FtpPassword. This must happen before PerformClick uses them.
-            TextBox_Url.Text = "ftp://203.0.113.10/"
+            TextBox_Url.Text = My.Settings.MasterServerUrl
             TextBox_User.Text = "ftpuser"
             TextBox_PW.Text = "YOUR_FTP_PASSWORD"
             Label_Url.Visible = False
@@ -298,7 +298,7 @@ Public Class Form1
     Private Sub RadioButton2_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton2.CheckedChanged       '副服务器选择时发生事件
         If RadioButton2.Checked = True Then
             Tempkey.SetValue("Server", "2")      '将服务器序号写入注册表
-            TextBox_Url.Text = "ftp://203.0.113.11/"
+            TextBox_Url.Text = My.Settings.StandbyServerUrl
             TextBox_User.Text = "ftpuser"
             TextBox_PW.Text = "YOUR_FTP_PASSWORD"
             Label_Url.Visible = False

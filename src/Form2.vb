@@ -206,7 +206,7 @@ Public Class Form2
     Private Sub RadioButton1_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton1.CheckedChanged
         If RadioButton1.Checked = True Then
             Tempkey.SetValue("Server", "1")
-            TextBox_Url.Text = "ftp://203.0.113.10/"
+            TextBox_Url.Text = My.Settings.MasterServerUrl
             TextBox_User.Text = "<FTP_USER>"
             TextBox_PW.Text = "<FTP_PASSWORD>"
             Label_Url.Visible = False
@@ -222,7 +222,7 @@ Public Class Form2
     Private Sub RadioButton2_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton2.CheckedChanged
         If RadioButton2.Checked = True Then
             Tempkey.SetValue("Server", "2")
-            TextBox_Url.Text = "ftp://203.0.113.11/"
+            TextBox_Url.Text = My.Settings.StandbyServerUrl
             TextBox_User.Text = "<FTP_USER>"
             TextBox_PW.Text = "<FTP_PASSWORD>"
             Label_Url.Visible = False
