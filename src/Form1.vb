@@ -125,19 +125,19 @@ Public Class Form1
         If Timer1.Enabled = True Then Timer1.Enabled = False
 
     End Sub
-    Sub CheckBox_Changed()       'CheckBox选择改变时发生
+    Sub CheckBox_Changed(sender As Object, e As EventArgs)       'CheckBox选择改变时发生
         Dim JKX As String
         Dim ActCheckBox As CheckBox
         Dim TempVal As Short
-        ' The index comes from the focused control's name, not from the sender. "CheckBox" is 8
-        ' characters, so "CheckBox10" yields 10. The clicked box must therefore hold focus.
-        TempVal = Val(Mid(Me.ActiveControl.Name, 9, Len((Me.ActiveControl.Name)) - 8)) '获取当前控件序号
+        ' The index comes from the sender's name, so the startup refresh also writes under the box
+        ' it changed. "CheckBox" is 8 characters, so "CheckBox10" yields 10.
+        TempVal = Val(Mid(sender.Name, 9, Len((sender.Name)) - 8)) '获取当前控件序号
         If TempVal < 10 Then
             JKX = "JK0" & TempVal
         Else
             JKX = "JK" & TempVal
         End If
-        ActCheckBox = CType(Me.ActiveControl, CheckBox)
+        ActCheckBox = CType(sender, CheckBox)
         subkey.SetValue(JKX, ActCheckBox.Checked)      ' 将JK是否需要自动启动的值写入注册表
 
     End Sub
@@ -170,6 +170,7 @@ Public Class Form1
                 Else
                     NowVer = JKVERkey.GetValue("NOWVER")     '打开分目录中的数值--赋当前版本
                 End If
+                JKVERkey.Close()
             End If
             Tempkey.SetValue("NowVer", NowVer)      ' 将当前版本写入注册表
             '执行安装更新程序
@@ -363,6 +364,7 @@ Public Class Form1
             Dim FtpWst As Stream = FtpWr.GetResponseStream()   '创建一个用于获取量下载的回应流
             Dim Sr As StreamReader = New StreamReader(FtpWst)     '创建一个读取流的stream对象
             Dim FileList As String = Sr.ReadToEnd()    '读取所有FTP目录
+            FtpWr.Close()
             ' This is a substring match on the raw listing, so any longer name containing FileName
             ' also counts as found.
             If FileList.Contains(FileName) Then   '如果目录中包含有相应的文件，则返回True
@@ -371,6 +373,8 @@ Public Class Form1
                 Return False
             End If
         Catch ex As WebException       '无法连接服务器时按未找到处理
+            Return False
+        Catch ex As Exception When TypeOf ex Is UriFormatException Or TypeOf ex Is NotSupportedException Or TypeOf ex Is InvalidCastException    '地址不是FTP地址时也按未找到处理
             Return False
         End Try
     End Function

@@ -43,6 +43,15 @@ Public Class Form1Tests
         Assert.Equal("True", Value("JK00", "JK03"))
         form.CheckBox3.Checked = False
         Assert.Equal("False", Value("JK00", "JK03"))
+        form.Close()
+
+        ' The startup refresh ticks JK00 while the JK01 box holds the focus.
+        Prepare("JK00", "JK01")
+        Registry.CurrentUser.CreateSubKey("SOFTWARE\JK00").SetValue("JK00", True)
+        Registry.CurrentUser.CreateSubKey("SOFTWARE\JK00").SetValue("JK01", True)
+        form = ShowForm1()
+        Assert.True(form.CheckBox0.Checked And form.CheckBox1.Checked)
+        Assert.Equal({"True", "True"}, {Value("JK00", "JK00"), Value("JK00", "JK01")})
     End Sub
 
     <Fact>
@@ -105,6 +114,11 @@ Public Class Form1Tests
         Assert.False(form.Button_Install.Visible)
         Click(form.RadioButton_CN)
         Assert.Equal("服务器上未找到安装程序，请与衡水君诚软件开发有限公司联系！", MessageOf(Sub() Click(form.Button_Inet)))
+        ' An empty address, one of another scheme and one without its scheme.
+        For Each address In {"", "http://127.0.0.1:2121/", "localhost:2121/"}
+            form.TextBox_Url.Text = address
+            Assert.Equal("服务器上未找到安装程序，请与衡水君诚软件开发有限公司联系！", MessageOf(Sub() Click(form.Button_Inet)))
+        Next
     End Sub
 
     <Fact>
