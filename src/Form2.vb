@@ -42,7 +42,7 @@ Public Class Form2
         Call Delay(100)
         If FtpFileExists(FtpRoot + SOLLAZO + "/", SOLLAZO + ".txt", FtpUser, FtpPassword) Then
             Me.Text = "JK_UPDATE_正在从样例服务器查询最新版本信息……"
-            My.Computer.Network.DownloadFile(FtpRoot + SOLLAZO + "/" + SOLLAZO + ".txt", DesktopPath + SOLLAZO + ".txt", FtpUser, FtpPassword, True, 100, True)
+            My.Computer.Network.DownloadFile(FtpRoot + SOLLAZO + "/" + SOLLAZO + ".txt", DesktopPath + SOLLAZO + ".txt", FtpUser, FtpPassword, True, 5000, True)
 
             Dim sr As StreamReader = New StreamReader(DesktopPath + SOLLAZO + ".txt", Encoding.GetEncoding("UTF-8"))
             TextBox_Info.Text = sr.ReadLine() & vbCrLf
@@ -132,17 +132,24 @@ Public Class Form2
     End Sub
     Private Function FtpFileExists(FtpName As String, FileName As String, UserName As String, PassWord As String)
         Dim str As String = FtpName
-        Dim req As FtpWebRequest = WebRequest.Create(str)
-        req.Credentials = New NetworkCredential(UserName, PassWord)
-        req.Method = WebRequestMethods.Ftp.ListDirectoryDetails
-        Dim res As FtpWebResponse = req.GetResponse()
-        Dim stream As Stream = res.GetResponseStream()
-        Dim sr As StreamReader = New StreamReader(stream)
-        If sr.ReadToEnd.Contains(FileName) Then
-            Return True
-        Else
+        Try
+            Dim req As FtpWebRequest = WebRequest.Create(str)
+            req.Credentials = New NetworkCredential(UserName, PassWord)
+            req.Method = WebRequestMethods.Ftp.ListDirectoryDetails
+            Using res As FtpWebResponse = req.GetResponse()
+                Dim stream As Stream = res.GetResponseStream()
+                Dim sr As StreamReader = New StreamReader(stream)
+                If sr.ReadToEnd.Contains(FileName) Then
+                    Return True
+                Else
+                    Return False
+                End If
+            End Using
+        Catch ex As WebException
             Return False
-        End If
+        Catch ex As Exception When TypeOf ex Is UriFormatException Or TypeOf ex Is NotSupportedException Or TypeOf ex Is InvalidCastException
+            Return False
+        End Try
     End Function
     Private Sub Button_Inet_Click(sender As Object, e As EventArgs) Handles Button_Inet.Click
         Button_Install.Visible = False

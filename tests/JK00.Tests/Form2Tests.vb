@@ -40,6 +40,11 @@ Public Class Form2Tests
         Assert.True(form.Button_Install.Visible And form.Button_Install.Enabled)
         Assert.Equal(Color.Lime, form.Button_Install.BackColor)
         Assert.Empty(Directory.GetFiles(Environment.GetEnvironmentVariable("HOME"), "*JK01.txt"))
+
+        ' A server that answers each message some 30 ms late.
+        Global.JK00.My.MySettings.Default("MasterServerUrl") = SlowServer()
+        form = ShowForm2("JK01", 0)
+        Assert.Equal("JK01——当前版本：Ver_0，最新版本：Ver_20230115", form.Text)
     End Sub
 
     <Fact>
@@ -55,6 +60,9 @@ Public Class Form2Tests
         Assert.False(form.Button_Install.Enabled)
 
         Assert.Equal("样例服务器上未查询到最新版本信息！", MessageOf(Sub() form = ShowForm2("JK03", 0)))
+        Assert.False(form.Button_Install.Visible)
+        ' No folder on the server for JK04.
+        Assert.Equal("样例服务器上未查询到最新版本信息！", MessageOf(Sub() form = ShowForm2("JK04", 0)))
         Assert.False(form.Button_Install.Visible)
     End Sub
 
@@ -86,6 +94,12 @@ Public Class Form2Tests
         Assert.Equal("3", Value("JK_Temp", "Server"))
         Assert.False(form.Button_Install.Visible)
         Assert.True(form.TextBox_Url.Visible)
+        ' A wrong password, then an empty address.
+        ChooseStaging(form, "<FTP_USER>", "wrong")
+        Assert.Equal("The installer is not found on the server. Please contact Sample Studio... ", MessageOf(Sub() Click(form.Button_Inet)))
+        form.TextBox_Url.Text = ""
+        Assert.Equal("The installer is not found on the server. Please contact Sample Studio... ", MessageOf(Sub() Click(form.Button_Inet)))
+        Assert.False(form.Button_Install.Visible)
     End Sub
 
     <Fact>

@@ -60,6 +60,38 @@ Module Ui
         Loop
     End Sub
 
+    ' Starts a relay to the FTP stand-in that passes on each piece of a message 30 ms late, as a
+    ' distant server does, and returns its address.
+    Public Function SlowServer() As String
+        Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        listener.Start()
+        Dim relay = Sub(source As Net.Sockets.TcpClient, target As Net.Sockets.TcpClient)
+                        Dim buffer(65535) As Byte
+                        Dim count As Integer
+                        Try
+                            Do
+                                count = source.GetStream().Read(buffer, 0, buffer.Length)
+                                Threading.Thread.Sleep(30)
+                                target.GetStream().Write(buffer, 0, count)
+                            Loop While count > 0
+                        Catch ex As Exception When TypeOf ex Is IOException Or TypeOf ex Is ObjectDisposedException
+                        End Try
+                        source.Close()
+                        target.Close()
+                    End Sub
+        Dim accept As New Threading.Thread(
+            Sub()
+                Do
+                    Dim client = listener.AcceptTcpClient()
+                    Dim server As New Net.Sockets.TcpClient("127.0.0.1", 2121)
+                    Call New Threading.Thread(Sub() relay(client, server)) With {.IsBackground = True}.Start()
+                    Call New Threading.Thread(Sub() relay(server, client)) With {.IsBackground = True}.Start()
+                Loop
+            End Sub) With {.IsBackground = True}
+        accept.Start()
+        Return "ftp://127.0.0.1:" & CType(listener.LocalEndpoint, Net.IPEndPoint).Port & "/"
+    End Function
+
     ' Runs the action, closes the message box that it opens and returns the box's text.
     Public Function MessageOf(action As Action) As String
         Dim text As String = Nothing
