@@ -15,7 +15,7 @@ Public Class Form2
     Dim FtpRoot As String
     Dim FtpUser As String
     Dim FtpPassword As String
-    Dim SOLLAZO As String
+    Dim JKX As String
     Dim ZWCAD_Ver As String
     Private Declare Function GetSystemDefaultLCID Lib "kernel32" () As Integer
     Public Declare Function GetTickCount Lib "kernel32" () As Long
@@ -33,18 +33,18 @@ Public Class Form2
         ZWCAD_Ver = "2022"
         key = Registry.CurrentUser
         Tempkey = key.CreateSubKey("SOFTWARE\JK_Temp")
-        SOLLAZO = Tempkey.GetValue("Install")
+        JKX = Tempkey.GetValue("Install")
         NowVer = Val(Tempkey.GetValue("NowVer"))
         DesktopPath = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
         If Microsoft.VisualBasic.Right(DesktopPath, 1) <> "\" Then DesktopPath = DesktopPath + "\"
         RadioButton_CN.Checked = True
         Me.ActiveControl = RadioButton1
         Call Delay(100)
-        If FtpFileExists(FtpRoot + SOLLAZO + "/", SOLLAZO + ".txt", FtpUser, FtpPassword) Then
+        If FtpFileExists(FtpRoot + JKX + "/", JKX + ".txt", FtpUser, FtpPassword) Then
             Me.Text = "JK_UPDATE_正在从样例服务器查询最新版本信息……"
-            My.Computer.Network.DownloadFile(FtpRoot + SOLLAZO + "/" + SOLLAZO + ".txt", DesktopPath + SOLLAZO + ".txt", FtpUser, FtpPassword, True, 5000, True)
+            My.Computer.Network.DownloadFile(FtpRoot + JKX + "/" + JKX + ".txt", DesktopPath + JKX + ".txt", FtpUser, FtpPassword, True, 5000, True)
 
-            Dim sr As StreamReader = New StreamReader(DesktopPath + SOLLAZO + ".txt", Encoding.GetEncoding("UTF-8"))
+            Dim sr As StreamReader = New StreamReader(DesktopPath + JKX + ".txt", Encoding.GetEncoding("UTF-8"))
             TextBox_Info.Text = sr.ReadLine() & vbCrLf
             NewVer = Val(TextBox_Info.Text)
             While sr.Peek() > 0
@@ -55,12 +55,12 @@ Public Class Form2
             sr.Close()
             sr = Nothing
             TextBox_Info.SelectionStart = 0
-            File.Delete(DesktopPath + SOLLAZO + ".txt")
+            File.Delete(DesktopPath + JKX + ".txt")
 
             If NewVer > NowVer Then
-                Me.Text = SOLLAZO & "——当前版本：" & "Ver_" & NowVer & "，最新版本：" & "Ver_" & NewVer
-                If FtpFileExists(FtpRoot + SOLLAZO + "/", SOLLAZO + ".dll", FtpUser, FtpPassword) Then
-                    Button_Install.Text = "下载最新" + SOLLAZO + "_Ver_" & NewVer
+                Me.Text = JKX & "——当前版本：" & "Ver_" & NowVer & "，最新版本：" & "Ver_" & NewVer
+                If FtpFileExists(FtpRoot + JKX + "/", JKX + ".dll", FtpUser, FtpPassword) Then
+                    Button_Install.Text = "下载最新" + JKX + "_Ver_" & NewVer
                     Button_Install.Enabled = True
                     Button_Install.BackColor = Color.Lime
                 Else
@@ -71,8 +71,8 @@ Public Class Form2
                 End If
 
             Else
-                Me.Text = SOLLAZO & "——当前版本 " & "Ver_" & NowVer & " 已是最新版本"
-                Button_Install.Text = SOLLAZO + "当前版本已是最新版本"
+                Me.Text = JKX & "——当前版本 " & "Ver_" & NowVer & " 已是最新版本"
+                Button_Install.Text = JKX + "当前版本已是最新版本"
                 Button_Install.Enabled = False
                 Button_Install.BackColor = Color.LightGray
             End If
