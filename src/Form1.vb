@@ -74,7 +74,7 @@ Public Class Form1
             TheLabel_U = CType(Me.Controls("Label_U" & i), Label)
             AddHandler TheCheckBox.CheckedChanged, AddressOf CheckBox_Changed
             AddHandler TheButton.Click, AddressOf Install_Click
-            AddHandler TheButton_U.Click, AddressOf Uinstall_Click
+            AddHandler TheButton_U.Click, AddressOf Uninstall_Click
             '设置循环启动计数器 i
             Arr_Che.Add(TheCheckBox)    '将Me控件名称赋值到Me控件数组
             Arr_Lab.Add(TheLabel)    '将Me控件名称赋值到Me控件数组
@@ -128,14 +128,14 @@ Public Class Form1
     Sub CheckBox_Changed(sender As Object, e As EventArgs)       'CheckBox选择改变时发生
         Dim JKX As String
         Dim ActCheckBox As CheckBox
-        Dim TempVal As Short
+        Dim JKNum As Short
         ' The index comes from the sender's name, so the startup refresh also writes under the box
         ' it changed. "CheckBox" is 8 characters, so "CheckBox10" yields 10.
-        TempVal = Val(Mid(sender.Name, 9, Len((sender.Name)) - 8)) '获取当前控件序号
-        If TempVal < 10 Then
-            JKX = "JK0" & TempVal
+        JKNum = Val(Mid(sender.Name, 9, Len((sender.Name)) - 8)) '获取当前控件序号
+        If JKNum < 10 Then
+            JKX = "JK0" & JKNum
         Else
-            JKX = "JK" & TempVal
+            JKX = "JK" & JKNum
         End If
         ActCheckBox = CType(sender, CheckBox)
         subkey.SetValue(JKX, ActCheckBox.Checked)      ' 将JK是否需要自动启动的值写入注册表
@@ -144,14 +144,14 @@ Public Class Form1
     Sub Install_Click()
         '安装载入按钮
         Dim JKX As String
-        Dim TempVal As Short
+        Dim JKNum As Short
         ' "Button" is 6 characters, so "Button3" yields 3. The module buttons must keep the plain
         ' "Button" prefix plus the index.
-        TempVal = Val(Mid(Me.ActiveControl.Name, 7, Len((Me.ActiveControl.Name)) - 6)) '获取当前控件序号
-        If TempVal < 10 Then
-            JKX = "JK0" & TempVal
+        JKNum = Val(Mid(Me.ActiveControl.Name, 7, Len((Me.ActiveControl.Name)) - 6)) '获取当前控件序号
+        If JKNum < 10 Then
+            JKX = "JK0" & JKNum
         Else
-            JKX = "JK" & TempVal
+            JKX = "JK" & JKNum
         End If
         ' Button_Install becomes visible only after FtpFileExists found the installer, so it gates
         ' every install or update.
@@ -192,32 +192,32 @@ Public Class Form1
         End If
 
     End Sub
-    Sub Uinstall_Click()
+    Sub Uninstall_Click()
         '安装删除按钮
         Dim JKX As String
-        Dim TempVal As Short
+        Dim JKNum As Short
         ' "Button_U" is 8 characters, so "Button_U10" yields 10. The result also indexes Arr_But_U
         ' and Arr_Lab_U directly.
-        TempVal = Val(Mid(Me.ActiveControl.Name, 9, Len((Me.ActiveControl.Name)) - 8)) '获取当前控件序号
-        If TempVal < 10 Then
-            JKX = "JK0" & TempVal
+        JKNum = Val(Mid(Me.ActiveControl.Name, 9, Len((Me.ActiveControl.Name)) - 8)) '获取当前控件序号
+        If JKNum < 10 Then
+            JKX = "JK0" & JKNum
         Else
-            JKX = "JK" & TempVal
+            JKX = "JK" & JKNum
         End If
-        If Arr_But_U(TempVal).Text = "卸载" Then     '按钮设置
-            Arr_But_U(TempVal).Text = "撤消卸载"
-            Arr_But_U(TempVal).Backcolor = Color.Red
-            Arr_Lab_U(TempVal).Visible = True
+        If Arr_But_U(JKNum).Text = "卸载" Then     '按钮设置
+            Arr_But_U(JKNum).Text = "撤消卸载"
+            Arr_But_U(JKNum).Backcolor = Color.Red
+            Arr_Lab_U(JKNum).Visible = True
             Unkey.SetValue(JKX, True)
         Else
-            Arr_But_U(TempVal).Text = "卸载"
-            Arr_But_U(TempVal).Backcolor = System.Drawing.SystemColors.Control
-            Arr_Lab_U(TempVal).Visible = False
+            Arr_But_U(JKNum).Text = "卸载"
+            Arr_But_U(JKNum).Backcolor = System.Drawing.SystemColors.Control
+            Arr_Lab_U(JKNum).Visible = False
             Unkey.SetValue(JKX, False)
         End If
         ' Row 0 acts as a master toggle. Its new state is copied to every visible row from 1 to
         ' JK_Max, while hidden rows for modules that are not installed keep their registry value.
-        If TempVal = 0 Then     '如果点击的是第一个按钮，则一起按两下
+        If JKNum = 0 Then     '如果点击的是第一个按钮，则一起按两下
             For i As Short = 1 To JK_Max        '设置循环启动计数器 i
                 If i < 10 Then
                     JKX = "JK0" & i
@@ -399,12 +399,12 @@ Public Class Form1
 
     Private Sub Button_Uninstall_Click(sender As Object, e As EventArgs) Handles Button_Uninstall.Click
         '定义进程的相关属性，比如创建进程所用的文件，创建进程时所需的参数等等。
-        Dim JK_Install = New System.Diagnostics.ProcessStartInfo()
-        JK_Install.FileName = ZWPath & "JK_Uninstall.exe"
+        Dim JK_Uninstall = New System.Diagnostics.ProcessStartInfo()
+        JK_Uninstall.FileName = ZWPath & "JK_Uninstall.exe"
         '设置以管理员身份运行，否则是不能复制，删除修改** JK00.dll，程序将假死
-        JK_Install.Verb = "RunAs"
-        JK_Install.LoadUserProfile = True
-        Dim Proc = System.Diagnostics.Process.Start(JK_Install) '创建一个新的进程，包含在Proc中 
+        JK_Uninstall.Verb = "RunAs"
+        JK_Uninstall.LoadUserProfile = True
+        Dim Proc = System.Diagnostics.Process.Start(JK_Uninstall) '创建一个新的进程，包含在Proc中 
         Me.Close()      '本程序已完成任务，所以结束
     End Sub
 

@@ -22,11 +22,11 @@ Public Class Form2
     Dim NowVer As Double
     Dim NewVer As Double
     Private Sub Delay(ByVal HowLong As Long)
-        Dim TimeOut As Long
-        TimeOut = My.Computer.Clock.TickCount
+        Dim StartT As Long
+        StartT = My.Computer.Clock.TickCount
         Do
             Application.DoEvents()
-        Loop Until TimeOut + HowLong < My.Computer.Clock.TickCount
+        Loop Until StartT + HowLong < My.Computer.Clock.TickCount
     End Sub
 
     Private Sub Form2_Load(sender As Object, e As EventArgs) Handles Me.Load
