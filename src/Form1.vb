@@ -131,7 +131,7 @@ Public Class Form1
         Dim JKNum As Short
         ' The index comes from the sender's name, so the startup refresh also writes under the box
         ' it changed. "CheckBox" is 8 characters, so "CheckBox10" yields 10.
-        JKNum = Val(Mid(sender.Name, 9, Len((sender.Name)) - 8)) '获取当前控件序号
+        JKNum = Val(Mid(sender.Name, 9, Len(sender.Name) - 8)) '获取当前控件序号
         If JKNum < 10 Then
             JKX = "JK0" & JKNum
         Else
@@ -147,7 +147,7 @@ Public Class Form1
         Dim JKNum As Short
         ' "Button" is 6 characters, so "Button3" yields 3. The module buttons must keep the plain
         ' "Button" prefix plus the index.
-        JKNum = Val(Mid(Me.ActiveControl.Name, 7, Len((Me.ActiveControl.Name)) - 6)) '获取当前控件序号
+        JKNum = Val(Mid(Me.ActiveControl.Name, 7, Len(Me.ActiveControl.Name) - 6)) '获取当前控件序号
         If JKNum < 10 Then
             JKX = "JK0" & JKNum
         Else
@@ -198,7 +198,7 @@ Public Class Form1
         Dim JKNum As Short
         ' "Button_U" is 8 characters, so "Button_U10" yields 10. The result also indexes Arr_But_U
         ' and Arr_Lab_U directly.
-        JKNum = Val(Mid(Me.ActiveControl.Name, 9, Len((Me.ActiveControl.Name)) - 8)) '获取当前控件序号
+        JKNum = Val(Mid(Me.ActiveControl.Name, 9, Len(Me.ActiveControl.Name) - 8)) '获取当前控件序号
         If JKNum < 10 Then
             JKX = "JK0" & JKNum
         Else
@@ -356,8 +356,7 @@ Public Class Form1
     End Sub
     Private Function FtpFileExists(ByVal FtpName As String, ByVal FileName As String, ByVal UserName As String, ByVal PassWord As String)  '判断服务器上是否存在某文件
         Try
-            Dim FtpFiletoString As String = FtpName  '赋值FTP文件路径，文件名
-            Dim FtpWe As FtpWebRequest = FtpWebRequest.Create(FtpFiletoString) '创建一个用于请求FTP的WebRequest
+            Dim FtpWe As FtpWebRequest = FtpWebRequest.Create(FtpName) '创建一个用于请求FTP的WebRequest
             FtpWe.Credentials = New NetworkCredential(UserName, PassWord)  '赋值FTP凭证
             FtpWe.Method = WebRequestMethods.Ftp.ListDirectoryDetails    '设置请求的方法为获取FTP目录
             Dim FtpWr As FtpWebResponse = FtpWe.GetResponse()    '创建一个用于接收响应的FtpWebResponse
@@ -404,7 +403,7 @@ Public Class Form1
         '设置以管理员身份运行，否则是不能复制，删除修改** JK00.dll，程序将假死
         JK_Uninstall.Verb = "RunAs"
         JK_Uninstall.LoadUserProfile = True
-        Dim Proc = System.Diagnostics.Process.Start(JK_Uninstall) '创建一个新的进程，包含在Proc中 
+        System.Diagnostics.Process.Start(JK_Uninstall) '创建一个新的进程
         Me.Close()      '本程序已完成任务，所以结束
     End Sub
 

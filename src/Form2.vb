@@ -131,9 +131,8 @@ Public Class Form2
         FtpPassword = TextBox_PW.Text
     End Sub
     Private Function FtpFileExists(FtpName As String, FileName As String, UserName As String, PassWord As String)
-        Dim str As String = FtpName
         Try
-            Dim req As FtpWebRequest = WebRequest.Create(str)
+            Dim req As FtpWebRequest = WebRequest.Create(FtpName)
             req.Credentials = New NetworkCredential(UserName, PassWord)
             req.Method = WebRequestMethods.Ftp.ListDirectoryDetails
             Using res As FtpWebResponse = req.GetResponse()
